@@ -1,7 +1,7 @@
 Imports TSSFL.Utility.General
 
 Module SelfService
-    Public Declare Ansi Sub PDF_to_HTML_VB6 Lib "tpth.dll" (ByRef inFile As String, ByRef outFile As String)
+    Public Declare Ansi Sub PDF_to_HTML_VB6 Lib "tpth.dll" (ByVal inFile As String, ByVal outFile As String)
 
     ''' <summary>Performs a check for the latest version of the application and updates it.</summary>
     ''' <param name="silent">Performs a silent check without warnings.</param>
