@@ -11,24 +11,12 @@ Public Class CommandLineTests
 
     <Fact>
     Public Sub StartOpensTheMainWindowTitledWithTheTrialInTheLanguageOfLangIni()
-        Using app As Process = StartApp(home)
-            Try
-                Assert.True(WindowShown("PDF to HTML - Trial - conversions left: 6"))
-            Finally
-                app.Kill()
-            End Try
-        End Using
+        Assert.True(WindowShown("PDF to HTML - Trial - conversions left: 6", home))
     End Sub
 
     <Fact>
     Public Sub VersionSwitchShowsTheVersionBox()
-        Using app As Process = StartApp(home, "-v")
-            Try
-                Assert.True(WindowShown("About PDF to HTML CLI"))
-            Finally
-                app.Kill()
-            End Try
-        End Using
+        Assert.True(WindowShown("About PDF to HTML CLI", home, "-v"))
     End Sub
 
     <Fact>

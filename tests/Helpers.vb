@@ -108,16 +108,22 @@ Public Module Helpers
         End Using
     End Function
 
-    ''' <summary>True once an X window titled title is shown, within 30 seconds.</summary>
-    Public Function WindowShown(ByVal title As String) As Boolean
-        For i As Integer = 1 To 60
-            Dim info As New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-            Using x As Process = Process.Start(info)
-                If x.StandardOutput.ReadToEnd().Contains("""" & title & """") Then Return True
-            End Using
-            Threading.Thread.Sleep(500)
-        Next
-        Return False
+    ''' <summary>Starts App.exe; true once it shows an X window titled title, within 30 seconds. The program is ended then.</summary>
+    Public Function WindowShown(ByVal title As String, ByVal home As String, ByVal ParamArray args() As String) As Boolean
+        Using app As Process = StartApp(home, args)
+            Try
+                For i As Integer = 1 To 60
+                    Dim info As New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+                    Using x As Process = Process.Start(info)
+                        If x.StandardOutput.ReadToEnd().Contains("""" & title & """") Then Return True
+                    End Using
+                    Threading.Thread.Sleep(500)
+                Next
+                Return False
+            Finally
+                app.Kill()
+            End Try
+        End Using
     End Function
 
     ''' <summary>Writes a one-page PDF that shows text.</summary>
