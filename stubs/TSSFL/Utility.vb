@@ -22,7 +22,7 @@ Namespace TSSFL.Utility
     End Module
 
     Public Module General
-        Public Const REFUSED As String = "ERR_KEY"
+        Private Const REFUSED As String = "ERR_KEY"
 
         ''' <summary>True when value equals one of items.</summary>
         Public Function InStrings(ByVal value As String, ByVal ParamArray items() As String) As Boolean
