@@ -42,20 +42,20 @@ static int write_linked(const char *html, const char *out, const char *name) {
 }
 
 void PDF_to_HTML_VB6(char *inFile, char *outFile) {
-    char in[4096], out[4096], folder[4096], base[4096], made[4200];
+    char in[4096], out[4096], stem[4096], folder[4200], base[8400], made[8500];
     snprintf(in, sizeof in, "%s", inFile);
     snprintf(out, sizeof out, "%s", outFile);
     slashes(in);
     slashes(out);
 
-    /* folder = outFile without .html, plus _files; name = its file name without .html */
-    snprintf(folder, sizeof folder, "%s", out);
-    char *dot = strrchr(folder, '.');
+    /* stem = outFile without .html, name = its file name; pdftohtml writes <stem>_files/<name>.html */
+    snprintf(stem, sizeof stem, "%s", out);
+    char *dot = strrchr(stem, '.');
     if (dot && strcmp(dot, ".html") == 0) *dot = 0;
-    char *slash = strrchr(folder, '/');
-    const char *name = slash ? slash + 1 : folder;
-    snprintf(base, sizeof base, "%s_files/%s", folder, name);
-    strncat(folder, "_files", sizeof folder - strlen(folder) - 1);
+    char *slash = strrchr(stem, '/');
+    const char *name = slash ? slash + 1 : stem;
+    snprintf(folder, sizeof folder, "%s_files", stem);
+    snprintf(base, sizeof base, "%s/%s", folder, name);
     mkdir(folder, 0755);
 
     pid_t pid = fork();
@@ -69,8 +69,7 @@ void PDF_to_HTML_VB6(char *inFile, char *outFile) {
     snprintf(made, sizeof made, "%s.html", base);
     char *html = status == 0 ? read_all(made) : NULL;
     if (html) {
-        const char *n = strrchr(base, '/') + 1;
-        if (write_linked(html, out, n) != 0) remove(out);
+        if (write_linked(html, out, name) != 0) remove(out);
         free(html);
     } else rmdir(folder);
     remove(made);
