@@ -273,7 +273,10 @@ Module SelfService
                                         ' Replace changes every ".html" in the path, so
                                         ' "...\TSSPTH_Temp_Data\outfile.html" becomes
                                         ' "...\TSSPTH_Temp_Data\outfile_files".
-                                        Rename(Replace(oldFile, ".html", "_files"), IO.Path.GetDirectoryName(newFile) & "\" & IO.Path.GetFileNameWithoutExtension(newFile) & "_files")
+                                        ' A PDF without images leaves no folder; MoveDirectory also moves it to another drive.
+                                        If FileIO.FileSystem.DirectoryExists(Replace(oldFile, ".html", "_files")) Then
+                                            FileIO.FileSystem.MoveDirectory(Replace(oldFile, ".html", "_files"), IO.Path.GetDirectoryName(newFile) & "\" & IO.Path.GetFileNameWithoutExtension(newFile) & "_files")
+                                        End If
                                     End If
 
                                     ' The trial count rises only after the output file exists, so

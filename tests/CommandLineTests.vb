@@ -88,5 +88,12 @@ Public Class CommandLineTests
         Assert.Contains("Hello PDF", html)
         Assert.Contains("<img src=""outfile_files\", html)
         Assert.NotEmpty(Directory.GetFiles(Path.Combine(output, "outfile_files")))
+
+        ' A non-ASCII folder on another file system than the temp folder (/dev/shm is in memory) gets the images too.
+        Dim elsewhere As String = Directory.CreateDirectory(Path.Combine("/dev/shm", Guid.NewGuid().ToString("N"), "Ausgabe é")).FullName
+        RunApp(home, "-i:" & pdf, "-o:" & elsewhere)
+
+        Assert.NotEmpty(Directory.GetFiles(Path.Combine(elsewhere, "Report_files")))
+        Assert.DoesNotContain(GetWord("cli_e2_ptt"), File.ReadAllLines(Path.Combine(folder, "report.log")))
     End Sub
 End Class
