@@ -18,7 +18,7 @@ Public Module Declarer
     Public Const JA As String = "日本語"
     Public Const KO As String = "한국어"
     Public ConfigDocument As New XmlDocument
-    Public LicenseElement As XmlElement
+    Public LangTextElement As XmlElement
     ''' <summary>
     ''' While empty, the Debug check fails and the forms keep skipping errors.
     ''' </summary>

@@ -20,7 +20,7 @@ Public Class Main
         My.Settings.lang = CStr(DirectCast(sender, ToolStripMenuItem).Tag)
         My.Settings.Save()
         ConfigDocument.Load(startPath & "\langs\" & My.Settings.lang & ".xml")
-        LicenseElement = ConfigDocument("LANG_TEXT")
+        LangTextElement = ConfigDocument("LANG_TEXT")
         ReloadInterfacesWithLang()
     End Sub
 

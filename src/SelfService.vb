@@ -52,8 +52,8 @@ Module SelfService
         End If
         ' The lookup key is lowercased. A missing entry returns the key itself, so untranslated
         ' text shows as its key.
-        If Declarer.LicenseElement(entry.ToLower()) IsNot Nothing Then
-            GetWord = CType(Declarer.LicenseElement(entry.ToLower()), System.Xml.XmlElement).GetAttribute("text")
+        If Declarer.LangTextElement(entry.ToLower()) IsNot Nothing Then
+            GetWord = Declarer.LangTextElement(entry.ToLower()).GetAttribute("text")
         Else
             GetWord = entry
         End If

@@ -38,7 +38,7 @@ Public Module Helpers
         My.Settings.Reload()
         startPath = AppFolder
         ConfigDocument.Load(startPath & "\langs\en.xml")
-        LicenseElement = ConfigDocument("LANG_TEXT")
+        LangTextElement = ConfigDocument("LANG_TEXT")
     End Sub
 
     ''' <summary>Runs action; the first modal dialog that it opens is read (its title, texts and message) and closed: with its last button (Cancel where there is one) or, without buttons of its own, with Close.</summary>

@@ -17,7 +17,7 @@ Partial Class MyApplication
 
         ' load language in XML
         ConfigDocument.Load(startPath & "\langs\" & MySettings.Default.lang & ".xml")
-        LicenseElement = ConfigDocument("LANG_TEXT")
+        LangTextElement = ConfigDocument("LANG_TEXT")
 
         'upgrade settings if need
         UpgradeSettings()
