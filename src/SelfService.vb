@@ -17,9 +17,9 @@ Module SelfService
             ' Only a reply of 3 to 9 characters counts as a version. Anything else is reported as
             ' a connection failure.
             If webLastUpdated.Length > 2 AndAlso webLastUpdated.Length < 10 Then
-                ' Any version string other than "9.1" is treated as newer.
-                If webLastUpdated <> "9.1" Then
-                    If (MsgBox(GetWord("new_ver_found"), MsgBoxStyle.OkCancel Or MsgBoxStyle.Question Or MsgBoxStyle.MsgBoxSetForeground, "PDF to HTML")) = MsgBoxResult.Ok Then
+                ' Any version string other than MAIN_VER is treated as newer.
+                If webLastUpdated <> MAIN_VER Then
+                    If (MsgBox(GetWord("new_ver_found"), MsgBoxStyle.OkCancel Or MsgBoxStyle.Question Or MsgBoxStyle.MsgBoxSetForeground, EFN)) = MsgBoxResult.Ok Then
                         Select Case My.Settings.lang
                             Case "sc"
                                 OpenRes(My.Settings.u_updates_sc)
@@ -34,13 +34,13 @@ Module SelfService
                         Application.Exit()
                     End If
                 Else
-                    If Not silent Then MsgBox(GetWord("no_new_ver"), 64, "PDF to HTML")
+                    If Not silent Then MsgBox(GetWord("no_new_ver"), 64, EFN)
                 End If
             Else
-                If Not silent Then MsgBox(updateError, 48, "PDF to HTML")
+                If Not silent Then MsgBox(updateError, 48, EFN)
             End If
         Catch ex As Exception
-            If Not silent Then MsgBox(updateError, 48, "PDF to HTML")
+            If Not silent Then MsgBox(updateError, 48, EFN)
         End Try
     End Sub
 
@@ -100,7 +100,7 @@ Module SelfService
         End Select
 
         If inter.Name = "Main" Then
-            Main.Text = "PDF to HTML - " & licenseText
+            Main.Text = EFN & " - " & licenseText
         Else
             About.lLicenseType.Text = licenseText
         End If
@@ -127,11 +127,11 @@ Module SelfService
             End
         End If
         If UBound(Environment.GetCommandLineArgs) = 1 AndAlso Environment.GetCommandLineArgs(1) = "-v" Then
-            MsgBox("PDF to HTML " & GetWord("cli") & vbNewLine & vbNewLine _
+            MsgBox(EFN & " " & GetWord("cli") & vbNewLine & vbNewLine _
                    & GetLicense() & vbNewLine & vbNewLine _
-                   & GetWord("version") & "9.1 (" & GetWord("build") & "045)" _
+                   & GetWord("version") & MAIN_VER & " (" & GetWord("build") & BUILD_VER & ")" _
                    & vbNewLine & vbNewLine & GetWord("copyright") _
-                   & copyright & " ZaldaNor Software. " & GetWord("rights"), 64, GetWord("about") & "PDF to HTML CLI")
+                   & copyright & " ZaldaNor Software. " & GetWord("rights"), 64, GetWord("about") & EFN & " CLI")
             End
         End If
 
@@ -155,12 +155,12 @@ Module SelfService
         Next
 
         If sourcePDF.Length < 1 Then
-            MsgBox(GetWord("need_pdf"), 64, "PDF to HTML")
+            MsgBox(GetWord("need_pdf"), 64, EFN)
         ElseIf Right(sourcePDF, 4).ToLower <> ".pdf" Then
-            MsgBox(GetWord("not_pdf") & vbNewLine & sourcePDF, 64, "PDF to HTML")
+            MsgBox(GetWord("not_pdf") & vbNewLine & sourcePDF, 64, EFN)
         Else
             If Not FileIO.FileSystem.FileExists(sourcePDF) Then
-                MsgBox(GetWord("pdf_no_exist") & vbNewLine & sourcePDF, 64, "PDF to HTML")
+                MsgBox(GetWord("pdf_no_exist") & vbNewLine & sourcePDF, 64, EFN)
             Else
                 ' The whole path is lowercased and every ".pdf" is replaced, so C:\A.pdf\B.PDF
                 ' gives c:\a.log\b.log.
@@ -168,7 +168,7 @@ Module SelfService
                 Try
                     sw = New System.IO.StreamWriter(logFileName, False, Text.Encoding.UTF8)
                 Catch
-                    MsgBox(GetWord("log_invalid") & vbNewLine & logFileName, 64, "PDF to HTML")
+                    MsgBox(GetWord("log_invalid") & vbNewLine & logFileName, 64, EFN)
                     GoTo eog_point
 
                 End Try
@@ -176,7 +176,7 @@ Module SelfService
                 ' The log must exist before anything is written. When it does not, nothing is
                 ' logged and sw is only closed at eog_point.
                 If Not FileIO.FileSystem.FileExists(logFileName) Then
-                    MsgBox(GetWord("log_invalid") & vbNewLine & logFileName, 64, "PDF to HTML")
+                    MsgBox(GetWord("log_invalid") & vbNewLine & logFileName, 64, EFN)
                 Else
                     sw.WriteLine("--" & GetWord("started") & Format(Now, "D") & " " & Format(Now, "T") & " --")
                     sw.WriteLine("CMD: " & Environment.CommandLine)
