@@ -34,13 +34,13 @@ Module SelfService
                         Application.Exit()
                     End If
                 Else
-                    If Not silent Then MsgBox(GetWord("no_new_ver"), 64, EFN)
+                    If Not silent Then MsgBox(GetWord("no_new_ver"), MsgBoxStyle.Information, EFN)
                 End If
             Else
-                If Not silent Then MsgBox(updateError, 48, EFN)
+                If Not silent Then MsgBox(updateError, MsgBoxStyle.Exclamation, EFN)
             End If
         Catch ex As Exception
-            If Not silent Then MsgBox(updateError, 48, EFN)
+            If Not silent Then MsgBox(updateError, MsgBoxStyle.Exclamation, EFN)
         End Try
     End Sub
 
@@ -131,7 +131,7 @@ Module SelfService
                    & GetLicense() & vbNewLine & vbNewLine _
                    & GetWord("version") & MAIN_VER & " (" & GetWord("build") & BUILD_VER & ")" _
                    & vbNewLine & vbNewLine & GetWord("copyright") _
-                   & copyright & " ZaldaNor Software. " & GetWord("rights"), 64, GetWord("about") & EFN & " CLI")
+                   & copyright & " ZaldaNor Software. " & GetWord("rights"), MsgBoxStyle.Information, GetWord("about") & EFN & " CLI")
             End
         End If
 
@@ -155,12 +155,12 @@ Module SelfService
         Next
 
         If sourcePDF.Length < 1 Then
-            MsgBox(GetWord("need_pdf"), 64, EFN)
+            MsgBox(GetWord("need_pdf"), MsgBoxStyle.Information, EFN)
         ElseIf Right(sourcePDF, 4).ToLower <> ".pdf" Then
-            MsgBox(GetWord("not_pdf") & vbNewLine & sourcePDF, 64, EFN)
+            MsgBox(GetWord("not_pdf") & vbNewLine & sourcePDF, MsgBoxStyle.Information, EFN)
         Else
             If Not FileIO.FileSystem.FileExists(sourcePDF) Then
-                MsgBox(GetWord("pdf_no_exist") & vbNewLine & sourcePDF, 64, EFN)
+                MsgBox(GetWord("pdf_no_exist") & vbNewLine & sourcePDF, MsgBoxStyle.Information, EFN)
             Else
                 ' The whole path is lowercased and every ".pdf" is replaced, so C:\A.pdf\B.PDF
                 ' gives c:\a.log\b.log.
@@ -168,7 +168,7 @@ Module SelfService
                 Try
                     sw = New System.IO.StreamWriter(logFileName, False, Text.Encoding.UTF8)
                 Catch
-                    MsgBox(GetWord("log_invalid") & vbNewLine & logFileName, 64, EFN)
+                    MsgBox(GetWord("log_invalid") & vbNewLine & logFileName, MsgBoxStyle.Information, EFN)
                     GoTo eog_point
 
                 End Try
@@ -176,7 +176,7 @@ Module SelfService
                 ' The log must exist before anything is written. When it does not, nothing is
                 ' logged and sw is only closed at eog_point.
                 If Not FileIO.FileSystem.FileExists(logFileName) Then
-                    MsgBox(GetWord("log_invalid") & vbNewLine & logFileName, 64, EFN)
+                    MsgBox(GetWord("log_invalid") & vbNewLine & logFileName, MsgBoxStyle.Information, EFN)
                 Else
                     sw.WriteLine("--" & GetWord("started") & Format(Now, "D") & " " & Format(Now, "T") & " --")
                     sw.WriteLine("CMD: " & Environment.CommandLine)
