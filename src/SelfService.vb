@@ -6,8 +6,6 @@ Module SelfService
     ''' <summary>Performs a check for the latest version of the application and updates it.</summary>
     ''' <param name="silent">Performs a silent check without warnings.</param>
     Public Sub CheckLatestVer(Optional ByVal silent As Boolean = False)
-        Dim userDataPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
-
         Dim webLastUpdated As String = String.Empty
         Dim updater As Net.WebClient = New Net.WebClient()
         Dim updateError As String = GetWord("cannot_connect") & vbNewLine & vbNewLine & GetWord("set_proxy")

@@ -25,8 +25,7 @@ Partial Class MyApplication
         ' run backjobs
         tmpThread.Start()
 
-        Dim tmpargs() As String = System.Environment.GetCommandLineArgs
-        For Each item As String In tmpargs
+        For Each item As String In Environment.GetCommandLineArgs
             If item.Contains("-FILES:") Then
                 Exit Sub
             End If
